@@ -104,12 +104,12 @@ Public Class Form1
         TStr1 = F2.RKey
         TStr2 = F2.RValue
         If TStr1 = "" Then Exit Sub
-        If Not IsCheck(1, TStr1) Then
+        If TStr1 <> LVStr.SelectedItems(0).Text AndAlso Not IsCheck(1, TStr1) Then
             MsgBox("错误:有相同的关键字", 16)
             Exit Sub
         End If
-        ' This is reached only after the duplicate check passes. The row is updated in place and
-        ' keeps its position.
+        ' This is reached when the key is unchanged or matches no other row. The row is updated in
+        ' place and keeps its position.
         LVStr.SelectedItems(0).Text = TStr1
         LVStr.SelectedItems(0).SubItems(1).Text = TStr2
     End Sub
@@ -146,7 +146,7 @@ Public Class Form1
         TStr1 = F2.RKey
         TStr2 = F2.RValue
         If TStr1 = "" Then Exit Sub
-        If Not IsCheck(2, TStr1) Then
+        If TStr1 <> LVImg.SelectedItems(0).Text AndAlso Not IsCheck(2, TStr1) Then
             MsgBox("错误:有相同的关键字", 16)
             Exit Sub
         End If
@@ -197,7 +197,7 @@ Public Class Form1
         TStr1 = F2.RKey
         TStr2 = F2.RValue
         If TStr1 = "" Then Exit Sub
-        If Not IsCheck(3, TStr1) Then
+        If TStr1 <> LVIcon.SelectedItems(0).Text AndAlso Not IsCheck(3, TStr1) Then
             MsgBox("错误:有相同的关键字", 16)
             Exit Sub
         End If
@@ -253,7 +253,7 @@ Public Class Form1
         TStr1 = F2.RKey
         TStr2 = F2.RValue
         If TStr1 = "" Then Exit Sub
-        If Not IsCheck(4, TStr1) Then
+        If TStr1 <> LVWAV.SelectedItems(0).Text AndAlso Not IsCheck(4, TStr1) Then
             MsgBox("错误:有相同的关键字", 16)
             Exit Sub
         End If
@@ -309,7 +309,7 @@ Public Class Form1
         TStr1 = F2.RKey
         TStr2 = F2.RValue
         If TStr1 = "" Then Exit Sub
-        If Not IsCheck(5, TStr1) Then
+        If TStr1 <> LVUDF.SelectedItems(0).Text AndAlso Not IsCheck(5, TStr1) Then
             MsgBox("错误:有相同的关键字", 16)
             Exit Sub
         End If
@@ -599,8 +599,8 @@ Public Class Form1
             Dim StrKey As String
             For Each StrKey In HTIcon.Keys
                 ' Icon files also go through Image.FromFile, so readers of the resource get an
-                ' Image, not an Icon.
-                objResourceWriter.AddResource(StrKey, System.Drawing.Image.FromFile(HTIcon.Item(StrKey)))
+                ' Image, not an Icon. It is stored as a Bitmap copy, which a .resx can hold.
+                objResourceWriter.AddResource(StrKey, New System.Drawing.Bitmap(System.Drawing.Image.FromFile(HTIcon.Item(StrKey))))
             Next
         End If
 
