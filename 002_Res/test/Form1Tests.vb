@@ -38,9 +38,10 @@ Public Class Form1Tests
     ''' <summary>An answer that fills Form2's page with a key and a value and confirms it.</summary>
     Function Fill(ByVal SID As Integer, ByVal Key As String, ByVal Value As String) As Action(Of Form)
         Return Sub(D)
-                   Page(D, SID)(0).Text = Key
-                   Page(D, SID)(1).Text = Value
-                   CType(Page(D, SID)(2), Button).PerformClick()
+                   Dim Boxes As Control() = Page(D, SID)
+                   Boxes(0).Text = Key
+                   Boxes(1).Text = Value
+                   CType(Boxes(2), Button).PerformClick()
                End Sub
     End Function
 
