@@ -36,11 +36,11 @@ Public Class Form1
             Case 5 : LV = Me.LVUDF
         End Select
         If LV.Items.Count > 0 Then
-            ' The whole list is scanned with no early exit. The match is exact text equality on
-            ' column 0.
+            ' The whole list is scanned with no early exit. The match on column 0 ignores case, as
+            ' the resource writers do when they refuse a repeated name.
             For I As Integer = 0 To LV.Items.Count - 1 Step 1
                 TKey = LV.Items(I).Text
-                If TKey = TStr Then
+                If String.Equals(TKey, TStr, StringComparison.OrdinalIgnoreCase) Then
                     TCheck = False
                 End If
             Next
@@ -104,12 +104,12 @@ Public Class Form1
         TStr1 = F2.RKey
         TStr2 = F2.RValue
         If TStr1 = "" Then Exit Sub
-        If TStr1 <> LVStr.SelectedItems(0).Text AndAlso Not IsCheck(1, TStr1) Then
+        If Not String.Equals(TStr1, LVStr.SelectedItems(0).Text, StringComparison.OrdinalIgnoreCase) AndAlso Not IsCheck(1, TStr1) Then
             MsgBox("错误:有相同的关键字", 16)
             Exit Sub
         End If
-        ' This is reached when the key is unchanged or matches no other row. The row is updated in
-        ' place and keeps its position.
+        ' This is reached when the key is unchanged but for case or matches no other row. The row is
+        ' updated in place and keeps its position.
         LVStr.SelectedItems(0).Text = TStr1
         LVStr.SelectedItems(0).SubItems(1).Text = TStr2
     End Sub
@@ -146,7 +146,7 @@ Public Class Form1
         TStr1 = F2.RKey
         TStr2 = F2.RValue
         If TStr1 = "" Then Exit Sub
-        If TStr1 <> LVImg.SelectedItems(0).Text AndAlso Not IsCheck(2, TStr1) Then
+        If Not String.Equals(TStr1, LVImg.SelectedItems(0).Text, StringComparison.OrdinalIgnoreCase) AndAlso Not IsCheck(2, TStr1) Then
             MsgBox("错误:有相同的关键字", 16)
             Exit Sub
         End If
@@ -197,7 +197,7 @@ Public Class Form1
         TStr1 = F2.RKey
         TStr2 = F2.RValue
         If TStr1 = "" Then Exit Sub
-        If TStr1 <> LVIcon.SelectedItems(0).Text AndAlso Not IsCheck(3, TStr1) Then
+        If Not String.Equals(TStr1, LVIcon.SelectedItems(0).Text, StringComparison.OrdinalIgnoreCase) AndAlso Not IsCheck(3, TStr1) Then
             MsgBox("错误:有相同的关键字", 16)
             Exit Sub
         End If
@@ -253,7 +253,7 @@ Public Class Form1
         TStr1 = F2.RKey
         TStr2 = F2.RValue
         If TStr1 = "" Then Exit Sub
-        If TStr1 <> LVWAV.SelectedItems(0).Text AndAlso Not IsCheck(4, TStr1) Then
+        If Not String.Equals(TStr1, LVWAV.SelectedItems(0).Text, StringComparison.OrdinalIgnoreCase) AndAlso Not IsCheck(4, TStr1) Then
             MsgBox("错误:有相同的关键字", 16)
             Exit Sub
         End If
@@ -309,7 +309,7 @@ Public Class Form1
         TStr1 = F2.RKey
         TStr2 = F2.RValue
         If TStr1 = "" Then Exit Sub
-        If TStr1 <> LVUDF.SelectedItems(0).Text AndAlso Not IsCheck(5, TStr1) Then
+        If Not String.Equals(TStr1, LVUDF.SelectedItems(0).Text, StringComparison.OrdinalIgnoreCase) AndAlso Not IsCheck(5, TStr1) Then
             MsgBox("错误:有相同的关键字", 16)
             Exit Sub
         End If
@@ -339,7 +339,24 @@ Public Class Form1
     ''' </summary>
     Private Sub LVImg_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles LVImg.Click
         Dim IMGFile As String = LVImg.SelectedItems(0).SubItems(1).Text
+        Dim OldImg As System.Drawing.Image = Me.PictureBox1.Image
         Me.PictureBox1.Image = System.Drawing.Image.FromFile(IMGFile)
+        If Not OldImg Is Nothing Then OldImg.Dispose()
+    End Sub
+
+    ''' <summary>
+    ''' LVImg alone lets a key be renamed in place. The new key keeps the IMG_ prefix, which the
+    ''' edit button cuts off and which keeps it apart from the other lists, and must match no other
+    ''' row, as an edit through Button4 must. Otherwise the rename is undone.
+    ''' </summary>
+    Private Sub LVImg_AfterLabelEdit(ByVal sender As Object, ByVal e As System.Windows.Forms.LabelEditEventArgs) Handles LVImg.AfterLabelEdit
+        If e.Label Is Nothing Then Exit Sub
+        If Not e.Label.StartsWith("IMG_") Then
+            e.CancelEdit = True
+        ElseIf Not String.Equals(e.Label, LVImg.Items(e.Item).Text, StringComparison.OrdinalIgnoreCase) AndAlso Not IsCheck(2, e.Label) Then
+            MsgBox("错误:有相同的关键字", 16)
+            e.CancelEdit = True
+        End If
     End Sub
 
     ''' <summary>
@@ -348,7 +365,9 @@ Public Class Form1
     ''' </summary>
     Private Sub LVIcon_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles LVIcon.Click
         Dim IMGFile As String = LVIcon.SelectedItems(0).SubItems(1).Text
+        Dim OldImg As System.Drawing.Image = Me.PictureBox2.Image
         Me.PictureBox2.Image = System.Drawing.Image.FromFile(IMGFile)
+        If Not OldImg Is Nothing Then OldImg.Dispose()
     End Sub
 
     Private Sub MenuItem2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem2.Click
@@ -529,8 +548,8 @@ Public Class Form1
         If LVStr.Items.Count > 0 Then
             TextObj.WriteLine("字符串资源:")
             For Each LVI In LVStr.Items
-                ' Hashtable.Add throws on a repeated key. IsCheck keeps keys unique only within
-                ' one list, so the same key may still arrive here from two different lists.
+                ' Hashtable.Add throws on a repeated key. IsCheck keeps keys unique within one
+                ' list, and each list's own prefix keeps them apart from the other lists.
                 HTStr.Add(LVI.SubItems(0).Text, LVI.SubItems(1).Text)
                 TStr = "Key=" & LVI.SubItems(0).Text & "  ***  Value=" & LVI.SubItems(1).Text
                 TextObj.WriteLine(TStr)
@@ -616,6 +635,7 @@ Public Class Form1
                 ' FileLen returns a Long. CInt throws OverflowException for any file longer than
                 ' 2,147,483,647 bytes.
                 UdfData1 = bStream1.ReadBytes(CInt(bufLen1))
+                bStream1.Close()
                 objResourceWriter.AddResource(StrKey, UdfData1)
             Next
         End If
@@ -628,6 +648,7 @@ Public Class Form1
                 bStream = New BinaryReader(fStream)
                 bufLen = FileLen(HTUDF.Item(StrKey))
                 UdfData = bStream.ReadBytes(CInt(bufLen))
+                bStream.Close()
                 objResourceWriter.AddResource(StrKey, UdfData)
             Next
         End If

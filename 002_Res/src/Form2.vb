@@ -141,7 +141,9 @@ Partial Public Class Form2
         Dim DD As String = OFD.FileName
         If DD = "" Then Exit Sub
         Me.TBImg2.Text = DD
+        Dim OldImg As Image = PBImg.Image
         PBImg.Image = Image.FromFile(DD)
+        If Not OldImg Is Nothing Then OldImg.Dispose()
     End Sub
     Private Sub Button6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button6.Click
         OFD.FileName = ""
@@ -150,7 +152,9 @@ Partial Public Class Form2
         Dim DD As String = OFD.FileName
         If DD = "" Then Exit Sub
         Me.TBIcon2.Text = DD
+        Dim OldImg As Image = PBIcon.Image
         PBIcon.Image = Image.FromFile(DD)
+        If Not OldImg Is Nothing Then OldImg.Dispose()
     End Sub
     Private Sub Button9_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button9.Click
         OFD.FileName = ""

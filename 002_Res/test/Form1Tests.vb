@@ -164,14 +164,32 @@ Public Class Form1Tests
             Dim Shown As String = Nothing
             Answer(AddressOf Edit.PerformClick, Sub(D)
                                                     Shown = Page(D, SID)(0).Text & "=" & Page(D, SID)(1).Text
-                                                    Fill(SID, "A", "new")(D)
+                                                    Fill(SID, "a", "new")(D)
                                                 End Sub)
             Assert.Equal("A=a", Shown)
-            Assert.Equal({Prefix & "A", "new", Prefix & "B", "b"}, Rows(LV))
+            Assert.Equal({Prefix & "a", "new", Prefix & "B", "b"}, Rows(LV))
             Dim Said As New List(Of String)
             Answer(AddressOf Edit.PerformClick, Fill(SID, "B", "other"), Message(Said))
             Assert.Equal({"错误:有相同的关键字"}, Said)
-            Assert.Equal({Prefix & "A", "new", Prefix & "B", "b"}, Rows(LV))
+            Assert.Equal({Prefix & "a", "new", Prefix & "B", "b"}, Rows(LV))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub ImageKeyRenamedInPlaceKeepsItsPrefixAndRefusesAnotherRowsKey()
+        Using F As Res.Form1 = Opened()
+            F.LVImg.Items.Add("IMG_A").SubItems.Add("a")
+            F.LVImg.Items.Add("IMG_B").SubItems.Add("b")
+            Dim Said As New List(Of String)
+            Dim Undone As New List(Of Boolean)
+            For Each Label As String In {"IMG_a", "A", "IMG_b", "IMG_C"}
+                Dim E As New LabelEditEventArgs(0, Label)
+                Dim Rename As Action = Sub() GetType(ListView).GetMethod("OnAfterLabelEdit", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(F.LVImg, {E})
+                If Label = "IMG_b" Then Answer(Rename, Message(Said)) Else Answer(Rename)
+                Undone.Add(E.CancelEdit)
+            Next
+            Assert.Equal({False, True, True, False}, Undone)
+            Assert.Equal({"错误:有相同的关键字"}, Said)
         End Using
     End Sub
 
@@ -183,9 +201,11 @@ Public Class Form1Tests
             Answer(AddressOf F.Button3.PerformClick, Fill(1, "Two", ""), Message(Said), Fill(1, "", "2"), Message(Said),
                    Sub(D) CType(D, Res.Form2).BB1.PerformClick())
             Answer(AddressOf F.Button3.PerformClick, Fill(1, "One", "x"), Message(Said))
+            ' The resource writers take names that differ only in case for the same name.
+            Answer(AddressOf F.Button3.PerformClick, Fill(1, "ONE", "x"), Message(Said))
             Answer(AddressOf F.Button2.PerformClick, Message(Said))
             Answer(AddressOf F.Button1.PerformClick, Message(Said))
-            Assert.Equal({"内容不可为空!", "内容不可为空!", "错误:有相同的关键字", "请先选择指定行!", "请先选择指定行!"}, Said)
+            Assert.Equal({"内容不可为空!", "内容不可为空!", "错误:有相同的关键字", "错误:有相同的关键字", "请先选择指定行!", "请先选择指定行!"}, Said)
             Assert.Equal({"STR_One", "1"}, Rows(F.LVStr))
         End Using
     End Sub
