@@ -61,7 +61,7 @@ Public Class Form1
         ' An empty key from the dialog ends the handler with the list unchanged.
         If TStr1 = "" Then Exit Sub
         If Not IsCheck(1, TStr1) Then
-            MsgBox("错误:有相同的关键字", 16)
+            MsgBox("错误:有相同的关键字", MsgBoxStyle.Critical)
             Exit Sub
         End If
         Dim LVI As ListViewItem
@@ -81,7 +81,7 @@ Public Class Form1
 
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
         If LVStr.SelectedItems.Count < 1 Then
-            MsgBox("请先选择指定行!", 16)
+            MsgBox("请先选择指定行!", MsgBoxStyle.Critical)
             Exit Sub
         End If
         Dim LVI As ListViewItem
@@ -94,7 +94,7 @@ Public Class Form1
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
         Dim TStr1, TStr2 As String
         If LVStr.SelectedItems.Count < 1 Then
-            MsgBox("请先选择指定行!", 16)
+            MsgBox("请先选择指定行!", MsgBoxStyle.Critical)
             Exit Sub
         End If
         Dim F2 As New Form2
@@ -105,7 +105,7 @@ Public Class Form1
         TStr2 = F2.RValue
         If TStr1 = "" Then Exit Sub
         If Not String.Equals(TStr1, LVStr.SelectedItems(0).Text, StringComparison.OrdinalIgnoreCase) AndAlso Not IsCheck(1, TStr1) Then
-            MsgBox("错误:有相同的关键字", 16)
+            MsgBox("错误:有相同的关键字", MsgBoxStyle.Critical)
             Exit Sub
         End If
         ' This is reached when the key is unchanged but for case or matches no other row. The row is
@@ -125,7 +125,7 @@ Public Class Form1
         TStr2 = F2.RValue
         If TStr1 = "" Then Exit Sub
         If Not IsCheck(2, TStr1) Then
-            MsgBox("错误:有相同的关键字", 16)
+            MsgBox("错误:有相同的关键字", MsgBoxStyle.Critical)
             Exit Sub
         End If
         Dim LVI As ListViewItem
@@ -136,7 +136,7 @@ Public Class Form1
     Private Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button4.Click
         Dim TStr1, TStr2 As String
         If LVImg.SelectedItems.Count < 1 Then
-            MsgBox("请先选择指定行!", 16)
+            MsgBox("请先选择指定行!", MsgBoxStyle.Critical)
             Exit Sub
         End If
         Dim F2 As New Form2
@@ -147,7 +147,7 @@ Public Class Form1
         TStr2 = F2.RValue
         If TStr1 = "" Then Exit Sub
         If Not String.Equals(TStr1, LVImg.SelectedItems(0).Text, StringComparison.OrdinalIgnoreCase) AndAlso Not IsCheck(2, TStr1) Then
-            MsgBox("错误:有相同的关键字", 16)
+            MsgBox("错误:有相同的关键字", MsgBoxStyle.Critical)
             Exit Sub
         End If
         LVImg.SelectedItems(0).Text = TStr1
@@ -156,7 +156,7 @@ Public Class Form1
 
     Private Sub Button5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button5.Click
         If LVImg.SelectedItems.Count < 1 Then
-            MsgBox("请先选择指定行!", 16)
+            MsgBox("请先选择指定行!", MsgBoxStyle.Critical)
             Exit Sub
         End If
         Dim LVI As ListViewItem
@@ -176,7 +176,7 @@ Public Class Form1
         TStr2 = F2.RValue
         If TStr1 = "" Then Exit Sub
         If Not IsCheck(3, TStr1) Then
-            MsgBox("错误:有相同的关键字", 16)
+            MsgBox("错误:有相同的关键字", MsgBoxStyle.Critical)
             Exit Sub
         End If
         Dim LVI As ListViewItem
@@ -187,7 +187,7 @@ Public Class Form1
     Private Sub Button7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button7.Click
         Dim TStr1, TStr2 As String
         If LVIcon.SelectedItems.Count < 1 Then
-            MsgBox("请先选择指定行!", 16)
+            MsgBox("请先选择指定行!", MsgBoxStyle.Critical)
             Exit Sub
         End If
         Dim F2 As New Form2
@@ -198,7 +198,7 @@ Public Class Form1
         TStr2 = F2.RValue
         If TStr1 = "" Then Exit Sub
         If Not String.Equals(TStr1, LVIcon.SelectedItems(0).Text, StringComparison.OrdinalIgnoreCase) AndAlso Not IsCheck(3, TStr1) Then
-            MsgBox("错误:有相同的关键字", 16)
+            MsgBox("错误:有相同的关键字", MsgBoxStyle.Critical)
             Exit Sub
         End If
         LVIcon.SelectedItems(0).Text = TStr1
@@ -207,7 +207,7 @@ Public Class Form1
 
     Private Sub Button8_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button8.Click
         If LVIcon.SelectedItems.Count < 1 Then
-            MsgBox("请先选择指定行!", 16)
+            MsgBox("请先选择指定行!", MsgBoxStyle.Critical)
             Exit Sub
         End If
         Dim LVI As ListViewItem
@@ -230,7 +230,7 @@ Public Class Form1
         TStr2 = F2.RValue
         If TStr1 = "" Then Exit Sub
         If Not IsCheck(4, TStr1) Then
-            MsgBox("错误:有相同的关键字", 16)
+            MsgBox("错误:有相同的关键字", MsgBoxStyle.Critical)
             Exit Sub
         End If
         Dim LVI As ListViewItem
@@ -243,7 +243,7 @@ Public Class Form1
     Private Sub Button10_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button10.Click
         Dim TStr1, TStr2 As String
         If LVWAV.SelectedItems.Count < 1 Then
-            MsgBox("请先选择指定行!", 16)
+            MsgBox("请先选择指定行!", MsgBoxStyle.Critical)
             Exit Sub
         End If
         Dim F2 As New Form2
@@ -254,7 +254,7 @@ Public Class Form1
         TStr2 = F2.RValue
         If TStr1 = "" Then Exit Sub
         If Not String.Equals(TStr1, LVWAV.SelectedItems(0).Text, StringComparison.OrdinalIgnoreCase) AndAlso Not IsCheck(4, TStr1) Then
-            MsgBox("错误:有相同的关键字", 16)
+            MsgBox("错误:有相同的关键字", MsgBoxStyle.Critical)
             Exit Sub
         End If
         LVWAV.SelectedItems(0).Text = TStr1
@@ -263,7 +263,7 @@ Public Class Form1
 
     Private Sub Button11_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button11.Click
         If LVWAV.SelectedItems.Count < 1 Then
-            MsgBox("请先选择指定行!", 16)
+            MsgBox("请先选择指定行!", MsgBoxStyle.Critical)
             Exit Sub
         End If
         Dim LVI As ListViewItem
@@ -286,7 +286,7 @@ Public Class Form1
         TStr2 = F2.RValue
         If TStr1 = "" Then Exit Sub
         If Not IsCheck(5, TStr1) Then
-            MsgBox("错误:有相同的关键字", 16)
+            MsgBox("错误:有相同的关键字", MsgBoxStyle.Critical)
             Exit Sub
         End If
         Dim LVI As ListViewItem
@@ -299,7 +299,7 @@ Public Class Form1
     Private Sub Button15_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button15.Click
         Dim TStr1, TStr2 As String
         If LVUDF.SelectedItems.Count < 1 Then
-            MsgBox("请先选择指定行!", 16)
+            MsgBox("请先选择指定行!", MsgBoxStyle.Critical)
             Exit Sub
         End If
         Dim F2 As New Form2
@@ -310,7 +310,7 @@ Public Class Form1
         TStr2 = F2.RValue
         If TStr1 = "" Then Exit Sub
         If Not String.Equals(TStr1, LVUDF.SelectedItems(0).Text, StringComparison.OrdinalIgnoreCase) AndAlso Not IsCheck(5, TStr1) Then
-            MsgBox("错误:有相同的关键字", 16)
+            MsgBox("错误:有相同的关键字", MsgBoxStyle.Critical)
             Exit Sub
         End If
         LVUDF.SelectedItems(0).Text = TStr1
@@ -319,7 +319,7 @@ Public Class Form1
 
     Private Sub Button16_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button16.Click
         If LVUDF.SelectedItems.Count < 1 Then
-            MsgBox("请先选择指定行!", 16)
+            MsgBox("请先选择指定行!", MsgBoxStyle.Critical)
             Exit Sub
         End If
         Dim LVI As ListViewItem
@@ -354,7 +354,7 @@ Public Class Form1
         If Not e.Label.StartsWith("IMG_") Then
             e.CancelEdit = True
         ElseIf Not String.Equals(e.Label, LVImg.Items(e.Item).Text, StringComparison.OrdinalIgnoreCase) AndAlso Not IsCheck(2, e.Label) Then
-            MsgBox("错误:有相同的关键字", 16)
+            MsgBox("错误:有相同的关键字", MsgBoxStyle.Critical)
             e.CancelEdit = True
         End If
     End Sub
@@ -397,7 +397,7 @@ Public Class Form1
         TStr2 = F2.RValue
         If TStr1 = "" Then Exit Sub
         If Not IsCheck(1, TStr1) Then
-            MsgBox("错误:有相同的关键字", 16)
+            MsgBox("错误:有相同的关键字", MsgBoxStyle.Critical)
             Exit Sub
         End If
         Dim LVI As ListViewItem
@@ -416,7 +416,7 @@ Public Class Form1
         TStr2 = F2.RValue
         If TStr1 = "" Then Exit Sub
         If Not IsCheck(2, TStr1) Then
-            MsgBox("错误:有相同的关键字", 16)
+            MsgBox("错误:有相同的关键字", MsgBoxStyle.Critical)
             Exit Sub
         End If
         Dim LVI As ListViewItem
@@ -433,7 +433,7 @@ Public Class Form1
         TStr2 = F2.RValue
         If TStr1 = "" Then Exit Sub
         If Not IsCheck(3, TStr1) Then
-            MsgBox("错误:有相同的关键字", 16)
+            MsgBox("错误:有相同的关键字", MsgBoxStyle.Critical)
             Exit Sub
         End If
         Dim LVI As ListViewItem
@@ -450,7 +450,7 @@ Public Class Form1
         TStr2 = F2.RValue
         If TStr1 = "" Then Exit Sub
         If Not IsCheck(4, TStr1) Then
-            MsgBox("错误:有相同的关键字", 16)
+            MsgBox("错误:有相同的关键字", MsgBoxStyle.Critical)
             Exit Sub
         End If
         Dim LVI As ListViewItem
@@ -467,7 +467,7 @@ Public Class Form1
         TStr2 = F2.RValue
         If TStr1 = "" Then Exit Sub
         If Not IsCheck(5, TStr1) Then
-            MsgBox("错误:有相同的关键字", 16)
+            MsgBox("错误:有相同的关键字", MsgBoxStyle.Critical)
             Exit Sub
         End If
         Dim LVI As ListViewItem
@@ -490,7 +490,7 @@ Public Class Form1
         If WavFile = "" Then Exit Sub
         ' 0x20000 (SND_FILENAME) makes the first argument a file path, and 0x1 (SND_ASYNC) returns
         ' at once while the sound keeps playing.
-        WinRes.PlaySound(WavFile, System.IntPtr.Zero, &H20001L)  '播放并不关闭，异步方式
+        WinRes.PlaySound(WavFile, System.IntPtr.Zero, &H20001)  '播放并不关闭，异步方式
     End Sub
 #End Region
 
