@@ -138,39 +138,39 @@ Partial Public Class Form2
         OFD.FileName = ""
         OFD.Filter = "图像文件(*.Bmp,*.Gif,*.Jpg,*.Png,*.Jpeg,*.emf)|*.bmp;*.gif;*.jpg;*.png;*.jpeg;*.emf"
         OFD.ShowDialog()
-        Dim DD As String = OFD.FileName
-        If DD = "" Then Exit Sub
-        Me.TBImg2.Text = DD
+        Dim FileName As String = OFD.FileName
+        If FileName = "" Then Exit Sub
+        Me.TBImg2.Text = FileName
         Dim OldImg As Image = PBImg.Image
-        PBImg.Image = Image.FromFile(DD)
+        PBImg.Image = Image.FromFile(FileName)
         If Not OldImg Is Nothing Then OldImg.Dispose()
     End Sub
     Private Sub Button6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button6.Click
         OFD.FileName = ""
         OFD.Filter = "图标(*.Ico,*.cur)|*.ico;*.cur"
         OFD.ShowDialog()
-        Dim DD As String = OFD.FileName
-        If DD = "" Then Exit Sub
-        Me.TBIcon2.Text = DD
+        Dim FileName As String = OFD.FileName
+        If FileName = "" Then Exit Sub
+        Me.TBIcon2.Text = FileName
         Dim OldImg As Image = PBIcon.Image
-        PBIcon.Image = Image.FromFile(DD)
+        PBIcon.Image = Image.FromFile(FileName)
         If Not OldImg Is Nothing Then OldImg.Dispose()
     End Sub
     Private Sub Button9_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button9.Click
         OFD.FileName = ""
         OFD.Filter = "声音文件(*.Wav)|*.Wav"
         OFD.ShowDialog()
-        Dim DD As String = OFD.FileName
-        If DD = "" Then Exit Sub
-        Me.TBWav2.Text = DD
+        Dim FileName As String = OFD.FileName
+        If FileName = "" Then Exit Sub
+        Me.TBWav2.Text = FileName
     End Sub
     Private Sub Button12_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button12.Click
         OFD.FileName = ""
         OFD.Filter = "所有文件(*.*)|*.*"
         OFD.ShowDialog()
-        Dim DD As String = OFD.FileName
-        If DD = "" Then Exit Sub
-        Me.TBUDF2.Text = DD
+        Dim FileName As String = OFD.FileName
+        If FileName = "" Then Exit Sub
+        Me.TBUDF2.Text = FileName
     End Sub
 
     ''' <summary>
@@ -182,11 +182,10 @@ Partial Public Class Form2
         Me.Height = Me.GBHelp.Height + 26
         Me.GBHelp.Left = 0
         Me.GBHelp.Top = 0
-        Dim A, B As String
-        A = vbTab + "这个小程序是我在使用资源文件时做的.我不喜欢用.NET自带的资源生成器,所以就做了这个软件."
-        B = A + vbCrLf + vbTab + "本软件使用非常简单:首先选择'新建菜单',然后你可以在各项中添加你所需要的数据(如:字符串,图像等),添加完数据后,按文件菜单中的保存Resources文件即可(注:本软件使用的关键字是按 类型+你自定的名称,如何你定义一个字符串资源,如果你起的名字是'CharOne',那生成的资源文件中的关键字是'STR_CharOne')."
-        B = B + vbCrLf + vbTab + "本程序在生成资源文件同时生成一个同名的文本类型的文件,保存所有资源文件中的关键字和值,方便你的使用. "
-        Me.TextBox1.Text = B
+        Dim HelpText As String = vbTab + "这个小程序是我在使用资源文件时做的.我不喜欢用.NET自带的资源生成器,所以就做了这个软件."
+        HelpText = HelpText + vbCrLf + vbTab + "本软件使用非常简单:首先选择'新建菜单',然后你可以在各项中添加你所需要的数据(如:字符串,图像等),添加完数据后,按文件菜单中的保存Resources文件即可(注:本软件使用的关键字是按 类型+你自定的名称,如何你定义一个字符串资源,如果你起的名字是'CharOne',那生成的资源文件中的关键字是'STR_CharOne')."
+        HelpText = HelpText + vbCrLf + vbTab + "本程序在生成资源文件同时生成一个同名的文本类型的文件,保存所有资源文件中的关键字和值,方便你的使用. "
+        Me.TextBox1.Text = HelpText
         ShowDialog()
     End Sub
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
@@ -195,11 +194,10 @@ Partial Public Class Form2
 
     Private Sub Button13_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button13.Click
 
-        Dim SS As String
-        SS = TBWav2.Text
+        Dim WavFile As String = TBWav2.Text
         ' Plays nothing until a file has been chosen.
-        If SS = "" Then Exit Sub
-        WinRes.PlaySound(SS, IntPtr.Zero, &H20001)
+        If WavFile = "" Then Exit Sub
+        WinRes.PlaySound(WavFile, IntPtr.Zero, &H20001)
     End Sub
 
 End Class
