@@ -540,7 +540,7 @@ Public Class Form1
         Dim bufLen As Long      '临时二进制文件 长度
         Dim bStream As BinaryReader
         Dim fStream As FileStream
-        Dim UdfData1 As Byte()   '临时二进制文件
+        Dim WavData As Byte()   '临时二进制文件
         Dim bufLen1 As Long      '临时二进制文件 长度
         Dim bStream1 As BinaryReader
         Dim fStream1 As FileStream
@@ -634,9 +634,9 @@ Public Class Form1
                 bufLen1 = FileLen(HTWav.Item(StrKey))
                 ' FileLen returns a Long. CInt throws OverflowException for any file longer than
                 ' 2,147,483,647 bytes.
-                UdfData1 = bStream1.ReadBytes(CInt(bufLen1))
+                WavData = bStream1.ReadBytes(CInt(bufLen1))
                 bStream1.Close()
-                objResourceWriter.AddResource(StrKey, UdfData1)
+                objResourceWriter.AddResource(StrKey, WavData)
             Next
         End If
         '第十一步：将自定义文件添加到资源文件
