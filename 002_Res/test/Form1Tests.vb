@@ -4,7 +4,7 @@ Imports System.Resources
 <Assembly: CollectionBehavior(DisableTestParallelization:=True)>
 
 ''' <summary>
-''' Jobs R1 to R11 of the resource-file generator, clicked through Form1 and the Form2 that it opens.
+''' The resource-file generator's jobs, clicked through Form1 and the Form2 that it opens.
 ''' SID numbers the parts as Form1.IsCheck does: 1 strings, 2 images, 3 icons, 4 WAV, 5 custom.
 ''' </summary>
 Public Class Form1Tests

@@ -6,7 +6,7 @@ using Xunit;
 
 namespace WorkflowLibrary1.Tests
 {
-    /// <summary>Job W1: Workflow1 hosted as the example hosts it, driven by the order's events.</summary>
+    /// <summary>Workflow1 hosted as the example hosts it, driven by the order's events.</summary>
     public class Workflow1Tests
     {
         private readonly WorkflowRuntime runtime = new WorkflowRuntime();
